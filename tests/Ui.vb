@@ -10,9 +10,8 @@ Friend Module Ui
     Friend Const PassKey As String = "HKEY_CURRENT_USER\MyComputerTestKey\Shells\pass"
     Friend ReadOnly Messages As New List(Of String)
     Private ReadOnly bodies As New Concurrent.BlockingCollection(Of Action)
-    Private ReadOnly thread As Threading.Thread = StartThread()
 
-    Private Function StartThread() As Threading.Thread
+    Sub New()
         Dim uiThread As New Threading.Thread(
             Sub()
                 Dim timer As New Timer With {.Interval = 50}
@@ -25,8 +24,7 @@ Friend Module Ui
         uiThread.IsBackground = True
         uiThread.SetApartmentState(Threading.ApartmentState.STA)
         uiThread.Start()
-        Return uiThread
-    End Function
+    End Sub
 
     Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()

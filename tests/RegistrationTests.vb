@@ -1,18 +1,10 @@
 Public Class RegistrationTests
 
-    ''' <summary>Starts as an unregistered user does: the splash's check opens Dialog1.</summary>
-    Private Shared Function StartUnregistered() As Form
-        Dim splash = App.My.Forms.SplashScreen1
-        splash.Show()
-        Assert.True(Ui.Until(Function() App.My.Forms.Dialog1.Visible))
-        Return splash
-    End Function
-
     <Fact>
     Public Sub Dialog1RegisterOpensZhuceAndClosingItUnregisteredEndsTheProgram()
         Ui.Run(
             Sub()
-                Dim splash = StartUnregistered()
+                Dim splash = Ui.StartUnregistered()
                 App.My.Forms.Dialog1.OK_Button.PerformClick()
                 Assert.True(App.My.Forms.zhuce.Visible)
                 Assert.False(App.My.Forms.MDIParent1.Visible)
@@ -25,7 +17,7 @@ Public Class RegistrationTests
     Public Sub DecliningInDialog1EndsTheProgram()
         Ui.Run(
             Sub()
-                Dim splash = StartUnregistered()
+                Dim splash = Ui.StartUnregistered()
                 App.My.Forms.Dialog1.Cancel_Button.PerformClick()
                 Assert.True(splash.IsDisposed)
                 Assert.False(App.My.Forms.zhuce.Visible)

@@ -4,10 +4,8 @@ Public Class StartTests
     Public Sub WithNoPassIDTheSplashShowsDialog1AndNotTheMainWindow()
         Ui.Run(
             Sub()
-                Dim splash = App.My.Forms.SplashScreen1
-                splash.Show()
+                Dim splash = Ui.StartUnregistered()
                 Assert.Equal(Command().Replace("""", ""), splash.Label1.Text)
-                Assert.True(Ui.Until(Function() App.My.Forms.Dialog1.Visible))
                 Assert.False(splash.Visible)
                 Assert.False(splash.Timer1.Enabled)
                 Assert.False(App.My.Forms.MDIParent1.Visible)
@@ -19,8 +17,7 @@ Public Class StartTests
         Ui.Run(
             Sub()
                 Registry.SetValue(Ui.PassKey, "passID", "不是注册码")
-                App.My.Forms.SplashScreen1.Show()
-                Assert.True(Ui.Until(Function() App.My.Forms.Dialog1.Visible))
+                Ui.StartUnregistered()
                 Assert.Null(Registry.GetValue(Ui.PassKey, "passID", Nothing))
                 Assert.False(App.My.Forms.MDIParent1.Visible)
             End Sub)

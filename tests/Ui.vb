@@ -59,6 +59,14 @@ Friend Module Ui
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ''' <summary>Starts as an unregistered user does: the splash's check opens Dialog1.</summary>
+    Friend Function StartUnregistered() As App.SplashScreen1
+        Dim splash = App.My.Forms.SplashScreen1
+        splash.Show()
+        Assert.True(Until(Function() App.My.Forms.Dialog1.Visible))
+        Return splash
+    End Function
+
     ''' <summary>Pumps the UI thread's messages until the condition holds; False after ten seconds.</summary>
     Friend Function Until(ByVal condition As Func(Of Boolean)) As Boolean
         Dim deadline = DateTime.Now.AddSeconds(10)

@@ -11,12 +11,13 @@ Partial Public Class read
     End Sub
     ''' <summary>
     ''' Speak blocks this worker thread until the whole text is read, so RunWorkerCompleted fires
-    ''' only after reading ends.
+    ''' only after reading ends. An error is passed on to it as e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             MyVoice.Speak(TextBox1.Text)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Public Sub myvoicepause()
@@ -36,12 +37,12 @@ Partial Public Class read
 
     End Sub
     ''' <summary>
-    ''' Errors from Speak are swallowed in DoWork, so this still runs and re-enables the reading
-    ''' controls after a failed read.
+    ''' After a failed read this shows DoWork's error in place of 已经阅读完, and still re-enables
+    ''' the reading controls.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted1(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-            MsgBox("已经阅读完")
+            MsgBox(If(e.Error Is Nothing, "已经阅读完", e.Error.Message))
             MDIParent1.i = 0
             MDIParent1.ToolStripButton1.Image = MDIParent1.ToolStripButton4.Image
             MDIParent1.readToolStripMenuItem.Enabled = True

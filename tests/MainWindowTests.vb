@@ -37,6 +37,16 @@ Public Class MainWindowTests
                 Assert.True(main.readToolStripMenuItem.Enabled)
                 Assert.True(main.ToolStripComboBox1.Enabled)
                 Assert.False(main.暂停ToolStripMenuItem.Enabled)
+
+                ' The speech engine fails: its error is shown, not "已经阅读完", and reading can start again.
+                Ui.Messages.Clear()
+                output.Dispose()
+                main.readToolStripMenuItem.PerformClick()
+                Assert.True(Ui.Until(Function() main.i = 0))
+                Console.SetOut(New IO.StringWriter)
+                Assert.DoesNotContain("已经阅读完", Ui.Messages)
+                Assert.Single(Ui.Messages)
+                Assert.True(main.readToolStripMenuItem.Enabled)
             End Sub)
     End Sub
 

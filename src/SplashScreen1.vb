@@ -4,12 +4,9 @@ Imports System.Security.Cryptography
 Public NotInheritable Class SplashScreen1
 
     Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim aaa = ""
         ' Command-line quotes are stripped before storing it in the hidden label.
         If Command() <> Nothing Then
-            aaa = Command()
-            aaa = aaa.Replace("""", "")
-            Label1.Text = aaa
+            Label1.Text = Command().Replace("""", "")
         End If
         Timer1.Enabled = True
 

@@ -40,7 +40,7 @@ Partial Public Class read
     ''' After a failed read this shows DoWork's error in place of 已经阅读完, and still re-enables
     ''' the reading controls.
     ''' </summary>
-    Private Sub BackgroundWorker1_RunWorkerCompleted1(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
             MsgBox(If(e.Error Is Nothing, "已经阅读完", e.Error.Message))
             MDIParent1.i = 0

@@ -3,7 +3,7 @@ Public Class MDIParent1
     ''' <summary>
     ''' 朗读状态：0 空闲，1 正在朗读，2 已暂停。read.vb 读完后把它置回 0。
     ''' </summary>
-    Public i As Integer
+    Public readingState As Integer
 
     ''' <summary>
     ''' SplashScreen1 把命令行（去掉引号）留在它隐藏的 Label1 里：那是要打开的文本文件。
@@ -18,7 +18,7 @@ Public Class MDIParent1
     Private Sub readToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles readToolStripMenuItem.Click
         read.TextBox1.Text = TextBox1.Text
         read.BackgroundWorker1.RunWorkerAsync()
-        i = 1
+        readingState = 1
         ToolStripButton1.Image = ToolStripButton2.Image
         readToolStripMenuItem.Enabled = False
         暂停ToolStripMenuItem.Enabled = True
@@ -26,16 +26,16 @@ Public Class MDIParent1
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click, 暂停ToolStripMenuItem.Click
-        Select Case i
+        Select Case readingState
             Case 0
                 readToolStripMenuItem_Click(sender, e)
             Case 1
                 read.myvoicepause()
-                i = 2
+                readingState = 2
                 ToolStripButton1.Image = ToolStripButton4.Image
             Case 2
                 read.myvoiceresume()
-                i = 1
+                readingState = 1
                 ToolStripButton1.Image = ToolStripButton2.Image
         End Select
     End Sub

@@ -43,7 +43,7 @@ Partial Public Class read
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
             MsgBox(If(e.Error Is Nothing, "已经阅读完", e.Error.Message))
-            MDIParent1.i = 0
+            MDIParent1.readingState = 0
             MDIParent1.ToolStripButton1.Image = MDIParent1.ToolStripButton4.Image
             MDIParent1.readToolStripMenuItem.Enabled = True
             MDIParent1.暂停ToolStripMenuItem.Enabled = False
